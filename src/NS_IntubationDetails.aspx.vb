@@ -261,8 +261,8 @@ Partial Class NS_IntubationDetails
                 IntubationData.DoCode = Request.QueryString("DoCode")
             End If
             IntubationData.IBCode = DDLIntubationDevice.SelectedValue
-            IntubationData.Remarks = txtremarks.Value.Replace("'", "''")
-            IntubationData.InsertedBy = txtInsertedBy.Value.Replace("'", "''")
+            IntubationData.Remarks = txtremarks.Value
+            IntubationData.InsertedBy = txtInsertedBy.Value
             IntubationData.UserCode = Session("UserCode")
             IntubationData.IsSaved = IIf(HidSaved.Value = 0, False, True)
             IntubationData.IsEdited = IIf(HidEdited.Value = 0, False, True)
