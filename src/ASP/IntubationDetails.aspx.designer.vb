@@ -825,9 +825,21 @@ Namespace ASP
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
+        Private Function __BuildControl__control35() As Label
+            Dim __ctrl As Label = New Label()
+            __ctrl.TemplateControl = Me
+            __ctrl.ApplyStyleSheetSkin(Me)
+            __ctrl.ID = "lblEmptyData"
+            __ctrl.Text = "No Records Found"
+            __ctrl.Visible = False
+            Return __ctrl
+        End Function
+
+        <System.Diagnostics.DebuggerNonUserCode()>
         Private Sub __BuildControl__control33(ByVal __ctrl As Control)
             Dim __parser As IParserAccessor = CType(__ctrl, IParserAccessor)
             __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                               " & vbCrLf & "                                 </tbody>" & vbCrLf & "                                </table>" & vbCrLf & "                            "))
+            __parser.AddParsedSubObject(Me.__BuildControl__control35())
         End Sub
 
         <System.Diagnostics.DebuggerNonUserCode()>
