@@ -1,0 +1,45 @@
+Imports Cylaza.Mediware.CAS
+
+' The rules that the page's jobs rest on.
+Public Class RuleTests
+
+    <Fact>
+    Public Sub Banner_shows_a_woman_with_months_and_days_and_a_room_with_no_description()
+        Dim page As New PageClient("P0002", "IP0002", "12/12/2026")
+
+        Assert.Equal("Anitha Suresh, Female 5M 12D", page.TextOf("Div_Patient_Name").Replace(ChrW(160), " ").Replace("  ", " "))
+        Assert.Equal("", page.TextOf("Div_Room"))
+        Assert.Equal("General Ward", page.TextOf("Div_Room_Type"))
+    End Sub
+
+    <Fact>
+    Public Sub ConvertToDate_leaves_the_date_as_it_was_for_text_it_cannot_parse()
+        Dim value As New Date(2026, 12, 1)
+
+        Assert.False(New GenFunction().ConvertToDate("10/12/2026 9:30", value, "dd/MM/yyyy hh:mm tt"))
+        Assert.Equal(New Date(2026, 12, 1), value)
+    End Sub
+
+    <Fact>
+    Public Sub GetIntubationDetails_numbers_the_entries_and_writes_their_dates_as_text()
+        Db.ResetEntries("P0001")
+        Db.AddEntry("IB01", New Date(2026, 12, 10, 0, 5, 0), Date.MinValue, "Sr. Mary", "")
+        Db.AddEntry("IB02", New Date(2026, 12, 11, 12, 30, 0), New Date(2026, 12, 12, 23, 59, 0), "Sr. Ann", "")
+
+        Dim table As DataTable = New Domain.IntubationDetailsBLL().GetIntubationDetails("IP0001", "P0001", "")
+
+        Assert.Equal({"1", "2"}, table.Rows.Cast(Of DataRow)().Select(Function(r) r("RowSlno").ToString()))
+        Assert.Equal({"10/12/2026 12:05 AM", "01/01/0001 12:00 AM"}, {table.Rows(0)("INSERTEDDATE"), table.Rows(0)("REMOVEDDATE")})
+        Assert.Equal({"11/12/2026 12:30 PM", "12/12/2026 11:59 PM"}, {table.Rows(1)("INSERTEDDATE"), table.Rows(1)("REMOVEDDATE")})
+    End Sub
+
+    <Fact>
+    Public Sub SaveIntubationDetails_returns_false_for_an_entry_that_does_not_exist()
+        Dim bll As New Domain.IntubationDetailsBLL()
+        Dim edit As New Core.IntubationDetailsDto With {.IsSaved = True, .IsEdited = True, .SLNO = "999999", .IBCode = "IB01", .InsertedBy = "Sr. Mary"}
+        Dim cancel As New Core.IntubationDetailsDto With {.IsSaved = True, .IsRemoved = True, .SLNO = "999999"}
+
+        Assert.False(bll.SaveIntubationDetails(edit))
+        Assert.False(bll.SaveIntubationDetails(cancel))
+    End Sub
+End Class
