@@ -11,7 +11,7 @@ Public Class PageTests
     Public Sub Opening_the_page_shows_the_patients_banner_and_the_device_list()
         Dim page As PageClient = OpenPatient1()
 
-        Assert.Equal("Ravi Kumar, Male / 40Y 2M", page.TextOf("Div_Patient_Name").Replace(ChrW(160), " ").Replace("  ", " "))
+        Assert.Contains(">Ravi Kumar,&nbsp;  <span>Male / 40Y 2M</span></div>", page.Html)
         Assert.Equal("Dr. Anil Menon", page.TextOf("Div_Doctor_Name"))
         Assert.Equal("10/12/2026 09:30:00 AM", page.TextOf("Div_Admission_Date"))
         Assert.Equal("Ward 3 North", page.TextOf("Div_Nursing_Station"))

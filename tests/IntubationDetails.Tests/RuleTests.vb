@@ -7,7 +7,7 @@ Public Class RuleTests
     Public Sub Banner_shows_a_woman_with_months_and_days_and_a_room_with_no_description()
         Dim page As New PageClient("P0002", "IP0002", "12/12/2026")
 
-        Assert.Equal("Anitha Suresh, Female 5M 12D", page.TextOf("Div_Patient_Name").Replace(ChrW(160), " ").Replace("  ", " "))
+        Assert.Contains(">Anitha Suresh,&nbsp;  <span>Female 5M 12D</span></div>", page.Html)
         Assert.Equal("", page.TextOf("Div_Room"))
         Assert.Equal("General Ward", page.TextOf("Div_Room_Type"))
     End Sub
