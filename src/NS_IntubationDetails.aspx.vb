@@ -19,9 +19,11 @@ Partial Class NS_IntubationDetails
             Dim dtAdmission As Date
             _genFun.ConvertToDate(Request.Item("AdmitDate"), dtAdmission, "dd/MM/yyyy")
             Dim inpatient As New Domain.InPatientBLL
-            Dim dtbed As DataTable = inpatient.GetInPatientInfo(Request.Item("IpNo").ToString.Trim())
-            Dim dtAdmisDatetimeStr As String = _genFun.GetDateString(dtbed.Rows(0)("AdmitDate"), "dd/MM/yyyy hh:mm:ss tt")
-            _genFun.ConvertToDate(dtAdmisDatetimeStr, dtAdmission, "dd/MM/yyyy hh:mm:ss tt")
+            Dim dtbed As DataTable = inpatient.GetInPatientInfo(If(Request.Item("IpNo"), "").Trim())
+            If dtbed.Rows.Count > 0 Then
+                Dim dtAdmisDatetimeStr As String = _genFun.GetDateString(dtbed.Rows(0)("AdmitDate"), "dd/MM/yyyy hh:mm:ss tt")
+                _genFun.ConvertToDate(dtAdmisDatetimeStr, dtAdmission, "dd/MM/yyyy hh:mm:ss tt")
+            End If
             Dim dtCurdatetime As Date
             _genFun.ConvertToDate(DateTime.Now.ToString("dd/MM/yyyy hh:mm:ss tt", System.Globalization.CultureInfo.InvariantCulture), dtCurdatetime, "dd/MM/yyyy hh:mm:ss tt")
             Dim timeDifference As Double = (dtCurdatetime - dtAdmission).TotalHours
@@ -45,7 +47,7 @@ Partial Class NS_IntubationDetails
         dtPatient = New DataTable
         dtIPBed = New DataTable
         Dim strPatientNo As String = Request("Pt_No")
-        Dim strIpNo As String = Request("IpNo")
+        Dim strIpNo As String = If(Request("IpNo"), "")
         strAge = Request("AdmitDate")
         strDocCode = (Request("DoCode"))
         Dim strRoomNo As String
@@ -91,7 +93,7 @@ Partial Class NS_IntubationDetails
                     End If
                     patientSex = patientSex & dtPatient.Rows(0)("PTN_DAYAGE") & "D"
                 End If
-                Div_Patient_Name.InnerHtml = strPatName + ",&nbsp;  <span>" + patientSex + "</span>"
+                Div_Patient_Name.InnerHtml = Server.HtmlEncode(strPatName) + ",&nbsp;  <span>" + patientSex + "</span>"
             End If
 
             Dim genFun As New GenFunction
@@ -120,11 +122,11 @@ Partial Class NS_IntubationDetails
                     End If
                     strCrossVisitCode = inpatient.GetIPCrossVisitCode()
                 End If
-                HidSaved.Value = 0
-                HidEdited.Value = 0
-                HidRemoved.Value = 0
-                HidPrevSlno.Value = ""
             End If
+            HidSaved.Value = 0
+            HidEdited.Value = 0
+            HidRemoved.Value = 0
+            HidPrevSlno.Value = ""
         Catch ex As Exception
             Dim pobj As New GenFunction
             pobj.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
@@ -307,6 +309,7 @@ Partial Class NS_IntubationDetails
             SaveData()
             _genFun.RunScript(Me, "DrawDatePicker();", False)
         Catch ex As Exception
+            _genFun.RunScript(Me, "ShowError('Error','Intubation Details Not Saved');", False)
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -384,6 +387,7 @@ Partial Class NS_IntubationDetails
                     SaveData()
                     _genFun.RunScript(Me, "DrawDatePicker();", False)
                 Catch ex As Exception
+                    _genFun.RunScript(Me, "ShowError('Error','Intubation Details Not Saved');", False)
                     _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, ex, "", "")
                 End Try
         End Select

@@ -5,7 +5,12 @@ Public Class PageClient
     Public Property Html As String
 
     Public Sub New(ByVal ptNo As String, ByVal ipNo As String, ByVal admitDate As String)
-        _url = "http://127.0.0.1:8080/NS/IntubationDetails.aspx?Pt_No=" & ptNo & "&IpNo=" & ipNo & "&AdmitDate=" & admitDate & "&Cmodule=NS&DoCode=D001"
+        Me.New("Pt_No=" & ptNo & "&IpNo=" & ipNo & "&AdmitDate=" & admitDate & "&Cmodule=NS&DoCode=D001")
+    End Sub
+
+    ' Opens the page with the given query string.
+    Public Sub New(ByVal query As String)
+        _url = "http://127.0.0.1:8080/NS/IntubationDetails.aspx?" & query
         Using web As New WebClient()
             Html = web.DownloadString(_url)
         End Using

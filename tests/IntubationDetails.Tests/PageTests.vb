@@ -24,6 +24,16 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub Opening_the_page_writes_the_patients_name_as_text()
+        Db.Row("UPDATE patients SET ptc_ptname = 'RAVI <KUMAR> & CO' WHERE pt_no = 'P0001' RETURNING pt_no")
+        Try
+            Assert.Contains(">Ravi &lt;Kumar&gt; &amp; Co,&nbsp;  <span>Male / 40Y 2M</span></div>", OpenPatient1().Html)
+        Finally
+            Db.Row("UPDATE patients SET ptc_ptname = 'RAVI KUMAR' WHERE pt_no = 'P0001' RETURNING pt_no")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Save_stores_a_new_entry_as_typed()
         Db.ResetEntries("P0001")
         Dim page As PageClient = OpenPatient1()
@@ -37,6 +47,18 @@ Public Class PageTests
                      {row("ip_no"), row("ns_code"), row("do_code"), row("ib_code"), row("itc_insertedby"), row("itc_remarks"), row("itc_cancel")})
         Assert.Equal(New Date(2026, 12, 11, 22, 15, 0), row("itc_inserteddate"))
         Assert.Equal(Date.MinValue, row("itc_removeddate"))
+    End Sub
+
+    <Fact>
+    Public Sub Save_stores_an_entry_of_an_outpatient_visit_that_has_no_inpatient_number()
+        Db.ResetEntries("P0001")
+        Dim page As New PageClient("Pt_No=P0001&OPIP=OP&VisitNo=V100&VisitDate=14/12/2026&DoCode=D001")
+
+        page.Post("DDLIntubationDevice", "IB02", "TxtVisitDate", "14/12/2026 10:15 AM", "txtInsertedBy", "Sr. Mary", "__EVENTTARGET", "btSave")
+
+        Assert.Contains("ShowError('Info','Intubation Details Saved Successfully');", page.Html)
+        Dim row As DataRow = Db.Row("SELECT * FROM intubation_details WHERE pt_no = 'P0001'")
+        Assert.Equal({"", "V100", "D001", "IB02"}, {row("ip_no"), row("vsc_slno"), row("do_code"), row("ib_code")})
     End Sub
 
     <Theory>
