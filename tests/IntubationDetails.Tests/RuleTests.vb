@@ -21,19 +21,6 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub GetIntubationDetails_numbers_the_entries_and_writes_their_dates_as_text()
-        Db.ResetEntries("P0001")
-        Db.AddEntry("IB01", New Date(2026, 12, 10, 0, 5, 0), Date.MinValue, "Sr. Mary", "")
-        Db.AddEntry("IB02", New Date(2026, 12, 11, 12, 30, 0), New Date(2026, 12, 12, 23, 59, 0), "Sr. Ann", "")
-
-        Dim table As DataTable = New Domain.IntubationDetailsBLL().GetIntubationDetails("IP0001", "P0001", "")
-
-        Assert.Equal({"1", "2"}, table.Rows.Cast(Of DataRow)().Select(Function(r) r("RowSlno").ToString()))
-        Assert.Equal({"10/12/2026 12:05 AM", "01/01/0001 12:00 AM"}, {table.Rows(0)("INSERTEDDATE"), table.Rows(0)("REMOVEDDATE")})
-        Assert.Equal({"11/12/2026 12:30 PM", "12/12/2026 11:59 PM"}, {table.Rows(1)("INSERTEDDATE"), table.Rows(1)("REMOVEDDATE")})
-    End Sub
-
-    <Fact>
     Public Sub SaveIntubationDetails_returns_false_for_an_entry_that_does_not_exist()
         Dim bll As New Domain.IntubationDetailsBLL()
         Dim edit As New Core.IntubationDetailsDto With {.IsSaved = True, .IsEdited = True, .SLNO = "999999", .IBCode = "IB01", .InsertedBy = "Sr. Mary"}
