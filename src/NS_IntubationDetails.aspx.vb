@@ -37,7 +37,7 @@ Partial Class NS_IntubationDetails
     End Sub
 
     Private Sub LoadPatientInfo()
-        Dim strAge As String
+        Dim strAdmitDate As String
         Dim patientSex As String = ""
         Dim strBedNo, strDocName, strDocCode As String
         Dim strRoomType As String
@@ -48,7 +48,7 @@ Partial Class NS_IntubationDetails
         dtIPBed = New DataTable
         Dim strPatientNo As String = Request("Pt_No")
         Dim strIpNo As String = If(Request("IpNo"), "")
-        strAge = Request("AdmitDate")
+        strAdmitDate = Request("AdmitDate")
         strDocCode = (Request("DoCode"))
         Dim strRoomNo As String
         Dim strNursingStation As String
@@ -61,7 +61,7 @@ Partial Class NS_IntubationDetails
                 dtPatient = patient.GetPatientById(strPatientNo, "", "", "", "")
                 Div_Patient_ID.InnerText = strPatientNo
                 strPatName = StrConv(dtPatient.Rows(0)("PTC_PTNAME"), VbStrConv.ProperCase)
-                Div_Admission_Date.InnerText = strAge
+                Div_Admission_Date.InnerText = strAdmitDate
                 Div_IP_Number.InnerText = strIpNo
                 Select Case dtPatient.Rows(0)("PTC_SEX")
                     Case "M"
