@@ -1,6 +1,6 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' One test a job of the page, over HTTP against the page that the README's test command starts.
+' A test of each thing a nurse does on the page, over HTTP against the page that the README's test command starts.
 Public Class PageTests
 
     Private Shared Function OpenPatient1() As PageClient

@@ -1,6 +1,6 @@
 Imports Cylaza.Mediware.CAS
 
-' The rules that the page's jobs rest on.
+' The rules in src/CAS and the banner's text that the page relies on.
 Public Class RuleTests
 
     <Fact>
